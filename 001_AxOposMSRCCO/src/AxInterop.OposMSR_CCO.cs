@@ -1521,6 +1521,24 @@ namespace AxOposMSR_CCO {
         }
         
         /// <summary>
+        /// On Windows AxHost creates the COM control as usual. Where no COM runs, the reader's
+        /// stand-in takes its place: ocx is set to it, and the multicaster is handed to it as its
+        /// event sink instead of a connection point.
+        /// </summary>
+        protected override void CreateHandle() {
+            if ((System.Environment.OSVersion.Platform == System.PlatformID.Win32NT)) {
+                base.CreateHandle();
+                return;
+            }
+            if ((this.ocx == null)) {
+                OposMSR_CCO.OPOSMSRClass control = new OposMSR_CCO.OPOSMSRClass();
+                this.eventMulticaster = new AxOPOSMSREventMulticaster(this);
+                control.Advise(this.eventMulticaster);
+                this.ocx = control;
+            }
+        }
+        
+        /// <summary>
         /// AxHost override that connects events. It relies on ocx already being set by
         /// AttachInterfaces, since the connection is made on that interface. Any exception is
         /// caught and dropped, leaving cookie unset and no events arriving through this host, with
