@@ -17,7 +17,7 @@ Public Class MSRData
     Private m_IIN As String = String.Empty
     Private m_DriversLicenseNumber As String = String.Empty
     Private m_ExpirationDate As String = String.Empty
-    Private m_BirthDate As DateTime = DateTime.Now
+    Private m_BirthDate As DateTime = DateTime.MinValue
 #End Region
 
 #Region "Properties"
@@ -133,8 +133,7 @@ Public Class MSRData
 
 #Region "Public Functions"
     ''' <summary>
-    ''' Only CA is mapped: track 1 gets "^" and track 2 gets "=". Every other state or track
-    ''' gets "^".
+    ''' Track 1 gets "^" and track 2 gets the standard "=", for CA and every other state.
     ''' </summary>
     Private Function StateDelimiter(ByVal State As String, ByVal TrackID As Integer) As String
         Dim Delimiter As String = "^"
@@ -146,6 +145,8 @@ Public Class MSRData
                     Case 2
                         Delimiter = "="
                 End Select
+            Case Else
+                If TrackID = 2 Then Delimiter = "="
         End Select
         Return Delimiter
     End Function
@@ -200,10 +201,12 @@ Public Class MSRData
         ' Get the rest of the name data
         Me.m_LastName = tempString1.Split("$"c)(0)
         ' The name field is last$first[$middle]. Without a '$' the index 1 throws. With no
-        ' middle part, MiddleName keeps its earlier value.
+        ' middle part, MiddleName is cleared.
         Me.m_FirstName = tempString1.Split("$"c)(1)
         If tempString1.Split("$"c).Length > 2 Then
             Me.m_MiddleName = tempString1.Split("$"c)(2)
+        Else
+            Me.m_MiddleName = String.Empty
         End If
 
         grp = Me.m_Track2Data.Split(Me.StateDelimiter(m_State, 2))
@@ -255,7 +258,7 @@ Public Class MSRData
     Public Function Age() As Integer
         ' We'll return -1 if the age can not be determined.
         Dim years As Integer = -1
-        If Me.m_BirthDate <> Date.Now Then
+        If Me.m_BirthDate <> DateTime.MinValue Then
             ' The Jan 1 1900 fallback fails this test, so a birth date that could not be
             ' parsed makes the age -1.
             If Me.m_BirthDate > New DateTime(1900, 1, 1) Then

@@ -123,6 +123,7 @@ Public Class frmAgeVerifyConfig
             txtFullName.Text = String.Format("{0} {1} {2}", m_MSR.FirstName, m_MSR.MiddleName, m_MSR.LastName).Replace("  ", " ")
             txtAddress1.Text = m_MSR.StreetAddress
             txtAddress2.Text = String.Format("{0}, {1}", m_MSR.City, m_MSR.State)
+            Me.BackColor = SystemColors.Control
 
             ' The age limit is 21, and exactly 21 passes.
             If m_MSR.Age >= 21 Then
@@ -164,6 +165,7 @@ Public Class frmAgeVerifyConfig
         txtFullName.Text = ""
         txtAddress1.Text = ""
         txtAddress2.Text = ""
+        Me.BackColor = SystemColors.Control
         ResetDebug()
     End Sub
 
@@ -187,6 +189,8 @@ Public Class frmAgeVerifyConfig
         txtTrack4.Text = oposMSR1.Track4Data.ToString
 
         ParseLicense()
+        ' The reader turns data events off when it delivers one; turn them on for the next swipe.
+        oposMSR1.DataEventEnabled = True
     End Sub
 
     ''' <summary>

@@ -62,7 +62,11 @@ Public Class frmFullScreen
         resource = "AgeVerify." & resource
         Dim resourceStream As Stream = Me.GetType.Assembly.GetManifestResourceStream(resource)
         bm = New Bitmap(resourceStream)
+        ' The stream stays open, as the bitmap reads from it for its whole life; the previous
+        ' bitmap is released.
+        Dim previous As Image = pctResult.Image
         pctResult.Image = bm
+        If previous IsNot Nothing Then previous.Dispose()
 
     End Sub
 
@@ -229,6 +233,8 @@ Public Class frmFullScreen
 
         'process Driver's License
         ParseLicense()
+        ' The reader turns data events off when it delivers one; turn them on for the next swipe.
+        oposMSR1.DataEventEnabled = True
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
@@ -272,6 +278,7 @@ Public Class frmFullScreen
         ' Re-open
         ResetForm()
         'dispose of memory used for configuration screen
+        frm.Dispose()
         frm = Nothing
     End Sub
 

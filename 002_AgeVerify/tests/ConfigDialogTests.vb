@@ -23,6 +23,8 @@ Public Class ConfigDialogTests
                        Assert.Equal("333", dialog.txtTrack3.Text)
                        Assert.Equal("444", dialog.txtTrack4.Text)
                        Assert.Contains("AGE: 30 Customer OK to buy alcohol", dialog.txtText.Text)
+                       OPOSMSRClass.Swipe(CardSwipe(Date.Today.AddYears(-20)))
+                       Assert.Contains("AGE: 20 NO ALCOHOL ALLOWED", dialog.txtText.Text)
                    End Sub)
     End Sub
 

@@ -19,8 +19,8 @@ Public Class MSRDataTests
         Assert.Equal("771111111", Parse(CaliforniaTrack1, "999999771111111=280719800715").DriversLicenseNumber)
     End Sub
 
-    <Fact()> Public Sub OtherStatesSplitTrack2OnCaretAndKeepTheNumber()
-        Dim data As MSRData = Parse("TXAUSTIN^DOE$JOHN^1 MAIN ST^", "636015011234567^280719800715")
+    <Fact()> Public Sub OtherStatesSplitTrack2OnEqualsAndKeepTheNumber()
+        Dim data As MSRData = Parse("TXAUSTIN^DOE$JOHN^1 MAIN ST^", "636015011234567=280719800715")
         Assert.Equal("AUSTIN", data.City)
         Assert.Equal("011234567", data.DriversLicenseNumber)
         Assert.Equal(New Date(1980, 7, 15), data.BirthDate)

@@ -4,7 +4,8 @@
  * codes. Open knows only the device names listed, comma-separated, in the environment variable
  * OPOS_MSR_DEVICES. Each line read from standard input is one card swipe, its tracks separated by
  * '|' (track1|track2|track3|track4); an open, claimed and enabled device with DataEventEnabled
- * takes the tracks and raises DataEvent on the thread that opened it.
+ * takes the tracks, turns DataEventEnabled off, as a reader does, and raises DataEvent on the
+ * thread that opened it.
  */
 namespace OposMSR_CCO
 {
@@ -174,6 +175,7 @@ namespace OposMSR_CCO
             Array.Copy(read, tracks, 4);
             int status = 0;
             for (int i = 0; i < 4; i++) status |= Math.Min(tracks[i].Length, 255) << (8 * i);
+            dataEventEnabled = false;
             SOData(status);
         }
 
