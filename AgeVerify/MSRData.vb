@@ -225,7 +225,7 @@ Public Class MSRData
                 If alphaNumber > 0 AndAlso alphaNumber < 27 Then
                     ' 64 plus 1 to 26 maps to 'A' to 'Z', so "011234567" becomes "A1234567".
                     ' Values out of range or not numeric leave the number as it is.
-                    Me.m_DriversLicenseNumber = CStr(Convert.ToChar(64 + alphaNumber)) & Me.m_DriversLicenseNumber.Substring(2)
+                    Me.m_DriversLicenseNumber = Convert.ToChar(64 + alphaNumber) & Me.m_DriversLicenseNumber.Substring(2)
                 End If
             Catch ex As Exception
             End Try

@@ -16,7 +16,7 @@ Public Class frmAgeVerifyConfig
 
     Dim m_MSR As MSRData = New MSRData
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAgeVerifyConfig_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         txtText.Text = ""
 
@@ -29,12 +29,12 @@ Public Class frmAgeVerifyConfig
 
     Private Sub OpenDevice()
 
-        Dim result As Int32
+        Dim openResult As Int32
         Dim claimResult As Int32
 
         'Open the MSR control with the correct device name.
         With oposMSR1
-            result = .Open(txtDevice.Text)
+            openResult = .Open(txtDevice.Text)
             ' The claim waits up to 1000 ms for the reader.
             claimResult = .ClaimDevice(1000)
             .DeviceEnabled = True
@@ -42,7 +42,7 @@ Public Class frmAgeVerifyConfig
             .DataEventEnabled = True
             ' Zero means success. The form counts as ready only when both Open and ClaimDevice
             ' return it.
-            If result = 0 And claimResult = 0 Then
+            If openResult = 0 And claimResult = 0 Then
                 txtStatus.Text = "Ready to scan..."
                 txtStatus.BackColor = System.Drawing.Color.White
                 txtStatus.ForeColor = System.Drawing.Color.Black
@@ -54,7 +54,7 @@ Public Class frmAgeVerifyConfig
                 'Device is NOT ready for scanning - disable all unneccessary elements
                 'If this happens, then the OCX control is in a broken state and the user will have to restart the program.
                 txtText.Text &= "Unable to Claim Device" & vbCrLf & "======================" & vbCrLf _
-                & "Open: " & result & vbCrLf & "Claim: " & claimResult & vbCrLf
+                & "Open: " & openResult & vbCrLf & "Claim: " & claimResult & vbCrLf
                 .ReleaseDevice()
                 .Close()
             End If
@@ -82,7 +82,7 @@ Public Class frmAgeVerifyConfig
             System.Configuration.AppSettingsReader()
 
         ' Throws if the OPOSDeviceName key is absent from appSettings.
-        Return oAppReader.GetValue("OPOSDeviceName", GetType([String]))
+        Return oAppReader.GetValue("OPOSDeviceName", GetType(String))
     End Function
 
     Private Sub SetDeviceName()

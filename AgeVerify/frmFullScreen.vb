@@ -73,20 +73,20 @@ Public Class frmFullScreen
     Private Sub OpenDevice()
         m_MSR.OPOSDeviceName = GetDeviceName()
 
-        Dim nRetVal As Integer = 0 'success return value
-        Dim intResult As Integer = 0
+        Dim claimResult As Integer = 0 'success return value
+        Dim openResult As Integer = 0
 
         With oposMSR1
-            intResult = .Open(m_MSR.OPOSDeviceName)
+            openResult = .Open(m_MSR.OPOSDeviceName)
             ' The OPOS claim timeout is in milliseconds.
-            nRetVal = .ClaimDevice(1000)
+            claimResult = .ClaimDevice(1000)
             .DeviceEnabled = True       'Enable Device
             ' Without this, the control raises no DataEvent for a swipe.
             .DataEventEnabled = True    'Enable data read.
 
             ' Both Open and ClaimDevice must return 0, the OPOS success code, before the form
             ' shows the ready state.
-            If intResult = 0 AndAlso nRetVal = 0 Then
+            If openResult = 0 AndAlso claimResult = 0 Then
                 txtStatus.Text = vbNewLine & "Ready to Scan..."
                 txtStatus.BackColor = Color.White
                 txtStatus.ForeColor = Color.Black
